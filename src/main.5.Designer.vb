@@ -1,0 +1,5 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+
+End Class
