@@ -77,7 +77,7 @@ Partial Public Class main
     End Sub
 
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
-        Dim found_rows() As DataRow = DataSet1.Tables(0).Select("count =" & countlegs - 1)
+        Dim found_rows() As DataRow = DataSet1.Tables(0).Select("Column1 =" & countlegs - 1)
         Me.Refresh()
     End Sub
 
@@ -85,15 +85,15 @@ Partial Public Class main
 
 #Region "новое направление, ПП или конфликт"
 
-    Private Sub create_leg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles create_leg.Click
+    Private Sub create_leg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles create_leg.Click, НовыйПодходКПерекресткуToolStripMenuItem.Click
         newleg()
     End Sub
 
-    Private Sub Create_pedes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Create_pedes.Click
+    Private Sub Create_pedes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Create_pedes.Click, НовыйПодходКПерекресткуToolStripMenuItem1.Click
         newpedes()
     End Sub
 
-    Private Sub Create_without_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Create_without.Click
+    Private Sub Create_without_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Create_without.Click, ОпределитьКонфликтныеПотокиToolStripMenuItem.Click
         newconflict()
     End Sub
 

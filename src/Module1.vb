@@ -71,15 +71,15 @@ Module Module1
         Dim ch_s As String
         Dim strarr_s() As String
         Dim str_final As String
-        Dim seperator() As Char = {"\"}
+        Dim seperator() As Char = {"\", "/"}
         Dim seperator2() As Char = {"."}
         Dim i As Integer
         ch_s = Me_text
         strarr_s = ch_s.Split(seperator)
         If strarr_s.Length > 1 Then
             ' Keeps the last path segment and drops the text after the final dot. Any inner dots
-            ' are removed as well, so "a\x.v1.tsg" yields "xv1". A name with no backslash gets the
-            ' label only.
+            ' are removed as well, so "a\x.v1.tsg" or "a/x.v1.tsg" yields "xv1". A name with no
+            ' separator gets the label only.
             ch_s = strarr_s(strarr_s.Length - 1)
             strarr_s = ch_s.Split(seperator2)
             str_final = ""

@@ -13,7 +13,7 @@ Partial Public Class main
 
         If acad = 1 Then
             acad = 0
-            acad_name = OpenFileDialog1.FileName
+            acad_name = SaveFileDialog1.FileName
             acad_export()
         ElseIf new_save = 1 Then
 
@@ -25,7 +25,7 @@ Partial Public Class main
 
                 ' The project file starts as a copy of the template in the startup folder. An
                 ' existing file of that name is overwritten.
-                System.IO.File.Copy(st & "\1.светофор2", SaveFileDialog1.FileName, True)
+                System.IO.File.Copy(st & "/1.светофор2", SaveFileDialog1.FileName, True)
 
                 filename = SaveFileDialog1.FileName
 
@@ -76,7 +76,7 @@ Partial Public Class main
 
 
             If SaveFileDialog1.FileName > "" Then
-                System.IO.File.Copy(st & "\1.светофор2", SaveFileDialog1.FileName, True)
+                System.IO.File.Copy(st & "/1.светофор2", SaveFileDialog1.FileName, True)
 
                 filename = SaveFileDialog1.FileName
 
@@ -154,7 +154,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         st = Application.StartupPath
 
 
@@ -384,7 +384,7 @@ Partial Public Class main
                     ComboBox_group_1.Text = "Налево+Прямо+Направо"
                     ' Image.FromFile raises if the bitmap is missing from the startup folder, and
                     ' this handler has no error trap.
-                    PictureBox_group_1.Image = Image.FromFile(st & "\group_l_th_r.bmp")
+                    PictureBox_group_1.Image = Image.FromFile(st & "/group_l_th_r.bmp")
 
                     ' The list is rebuilt on each change, so each group offers only the movements
                     ' allowed for the current group count.
@@ -407,9 +407,9 @@ Partial Public Class main
 
                 GroupBox_group_2.Enabled = True
                 ComboBox_group_1.Text = "Налево"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_l.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_l.bmp")
                 ComboBox_group_2.Text = "Прямо+Направо"
-                PictureBox_group_2.Image = Image.FromFile(st & "\group_th_r.bmp")
+                PictureBox_group_2.Image = Image.FromFile(st & "/group_th_r.bmp")
                 TextBox_Pbulic_2.Text = 0
                 TextBox_Parking_2.Text = 0
 
@@ -429,11 +429,11 @@ Partial Public Class main
                 GroupBox_group_3.Enabled = True
                 GroupBox_group_2.Enabled = True
                 ComboBox_group_1.Text = "Налево"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_l.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_l.bmp")
                 ComboBox_group_2.Text = "Прямо"
-                PictureBox_group_2.Image = Image.FromFile(st & "\group_th.bmp")
+                PictureBox_group_2.Image = Image.FromFile(st & "/group_th.bmp")
                 ComboBox_group_3.Text = "Направо"
-                PictureBox_group_3.Image = Image.FromFile(st & "\group_r.bmp")
+                PictureBox_group_3.Image = Image.FromFile(st & "/group_r.bmp")
                 TextBox_Pbulic_2.Text = 0
                 TextBox_Parking_2.Text = 0
                 TextBox_Pbulic_2.Text = 0
@@ -452,7 +452,7 @@ Partial Public Class main
         End Select
     End Sub
 
-    Private Sub ToolStripButton_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_save.Click
+    Private Sub ToolStripButton_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_save.Click, СохранитьЭлементToolStripMenuItem.Click
         Call saveelement()
     End Sub
 
@@ -481,19 +481,19 @@ Partial Public Class main
         text = ComboBox_group_1.Text
 
         If text = "Налево" Then
-            PictureBox_group_1.Image = Image.FromFile(st & "\group_l.bmp")
+            PictureBox_group_1.Image = Image.FromFile(st & "/group_l.bmp")
         ElseIf text = "Прямо" Then
-            PictureBox_group_1.Image = Image.FromFile(st & "\group_th.bmp")
+            PictureBox_group_1.Image = Image.FromFile(st & "/group_th.bmp")
         ElseIf text = "Направо" Then
-            PictureBox_group_1.Image = Image.FromFile(st & "\group_r.bmp")
+            PictureBox_group_1.Image = Image.FromFile(st & "/group_r.bmp")
         ElseIf text = "Налево+Прямо" Then
-            PictureBox_group_1.Image = Image.FromFile(st & "\group_l_th.bmp")
+            PictureBox_group_1.Image = Image.FromFile(st & "/group_l_th.bmp")
         ElseIf text = "Прямо+Направо" Then
-            PictureBox_group_1.Image = Image.FromFile(st & "\group_th_r.bmp")
+            PictureBox_group_1.Image = Image.FromFile(st & "/group_th_r.bmp")
         ElseIf text = "Налево+Прямо+Направо" Then
-            PictureBox_group_1.Image = Image.FromFile(st & "\group_l_th_r.bmp")
+            PictureBox_group_1.Image = Image.FromFile(st & "/group_l_th_r.bmp")
         ElseIf text = "Налево+Направо" Then
-            PictureBox_group_1.Image = Image.FromFile(st & "\group_l_r.bmp")
+            PictureBox_group_1.Image = Image.FromFile(st & "/group_l_r.bmp")
 
         End If
     End Sub
@@ -503,19 +503,19 @@ Partial Public Class main
         text = ComboBox_group_2.Text
 
         If text = "Налево" Then
-            PictureBox_group_2.Image = Image.FromFile(st & "\group_l.bmp")
+            PictureBox_group_2.Image = Image.FromFile(st & "/group_l.bmp")
         ElseIf text = "Прямо" Then
-            PictureBox_group_2.Image = Image.FromFile(st & "\group_th.bmp")
+            PictureBox_group_2.Image = Image.FromFile(st & "/group_th.bmp")
         ElseIf text = "Направо" Then
-            PictureBox_group_2.Image = Image.FromFile(st & "\group_r.bmp")
+            PictureBox_group_2.Image = Image.FromFile(st & "/group_r.bmp")
         ElseIf text = "Налево+Прямо" Then
-            PictureBox_group_2.Image = Image.FromFile(st & "\group_l_th.bmp")
+            PictureBox_group_2.Image = Image.FromFile(st & "/group_l_th.bmp")
         ElseIf text = "Прямо+Направо" Then
-            PictureBox_group_2.Image = Image.FromFile(st & "\group_th_r.bmp")
+            PictureBox_group_2.Image = Image.FromFile(st & "/group_th_r.bmp")
         ElseIf text = "Налево+Прямо+Направо" Then
-            PictureBox_group_2.Image = Image.FromFile(st & "\group_l_th_r.bmp")
+            PictureBox_group_2.Image = Image.FromFile(st & "/group_l_th_r.bmp")
         ElseIf text = "Налево+Направо" Then
-            PictureBox_group_2.Image = Image.FromFile(st & "\group_l_r.bmp")
+            PictureBox_group_2.Image = Image.FromFile(st & "/group_l_r.bmp")
 
         End If
     End Sub
@@ -525,23 +525,23 @@ Partial Public Class main
         text = ComboBox_group_3.Text
 
         If text = "Налево" Then
-            PictureBox_group_3.Image = Image.FromFile(st & "\group_l.bmp")
+            PictureBox_group_3.Image = Image.FromFile(st & "/group_l.bmp")
         ElseIf text = "Прямо" Then
-            PictureBox_group_3.Image = Image.FromFile(st & "\group_th.bmp")
+            PictureBox_group_3.Image = Image.FromFile(st & "/group_th.bmp")
         ElseIf text = "Направо" Then
-            PictureBox_group_3.Image = Image.FromFile(st & "\group_r.bmp")
+            PictureBox_group_3.Image = Image.FromFile(st & "/group_r.bmp")
         ElseIf text = "Налево+Прямо" Then
-            PictureBox_group_3.Image = Image.FromFile(st & "\group_l_th.bmp")
+            PictureBox_group_3.Image = Image.FromFile(st & "/group_l_th.bmp")
         ElseIf text = "Прямо+Направо" Then
-            PictureBox_group_3.Image = Image.FromFile(st & "\group_th_r.bmp")
+            PictureBox_group_3.Image = Image.FromFile(st & "/group_th_r.bmp")
         ElseIf text = "Налево+Прямо+Направо" Then
-            PictureBox_group_3.Image = Image.FromFile(st & "\group_l_th_r.bmp")
+            PictureBox_group_3.Image = Image.FromFile(st & "/group_l_th_r.bmp")
         ElseIf text = "Налево+Направо" Then
-            PictureBox_group_3.Image = Image.FromFile(st & "\group_l_r.bmp")
+            PictureBox_group_3.Image = Image.FromFile(st & "/group_l_r.bmp")
         End If
     End Sub
 
-    Private Sub delete_leg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delete_leg.Click
+    Private Sub delete_leg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delete_leg.Click, УдалитьЭлементToolStripMenuItem.Click
         Call deleteelement()
     End Sub
 

@@ -7,7 +7,7 @@ Partial Public Class main
     ''' err. Controls set before the failure keep the new values, and later ones keep the previous
     ''' approach's values, so field order decides what survives a bad row.
     ''' </summary>
-    Sub choose_leg()
+    Sub choose_leg() Handles DataGridView_list_legs.Click, DataGridView_list_legs.SelectionChanged
         On Error GoTo err
         ' With no approaches the grid has no current row, so CurrentRow would be Nothing.
         If countlegs = 0 Then
@@ -67,25 +67,25 @@ Partial Public Class main
                 ComboBox_group_1.Text = "Налево"
                 ' Image.FromFile raises an error if the file is missing under st, which skips
                 ' every field after this one.
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_l.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_l.bmp")
             Case 2
                 ComboBox_group_1.Text = "Прямо"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_th.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_th.bmp")
             Case 3
                 ComboBox_group_1.Text = "Направо"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_r.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_r.bmp")
             Case 4
                 ComboBox_group_1.Text = "Налево+Прямо"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_l_th.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_l_th.bmp")
             Case 5
                 ComboBox_group_1.Text = "Прямо+Направо"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_th_r.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_th_r.bmp")
             Case 6
                 ComboBox_group_1.Text = "Налево+Прямо+Направо"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_l_th_r.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_l_th_r.bmp")
             Case 7
                 ComboBox_group_1.Text = "Налево+Направо"
-                PictureBox_group_1.Image = Image.FromFile(st & "\group_l_r.bmp")
+                PictureBox_group_1.Image = Image.FromFile(st & "/group_l_r.bmp")
         End Select
         TextBox_Pbulic_1.Text = cr(0).Item(43)
         TextBox_Parking_1.Text = cr(0).Item(44)
@@ -97,25 +97,25 @@ Partial Public Class main
             Select Case cr(0).Item(46)
                 Case 1
                     ComboBox_group_2.Text = "Налево"
-                    PictureBox_group_2.Image = Image.FromFile(st & "\group_l.bmp")
+                    PictureBox_group_2.Image = Image.FromFile(st & "/group_l.bmp")
                 Case 2
                     ComboBox_group_2.Text = "Прямо"
-                    PictureBox_group_2.Image = Image.FromFile(st & "\group_th.bmp")
+                    PictureBox_group_2.Image = Image.FromFile(st & "/group_th.bmp")
                 Case 3
                     ComboBox_group_2.Text = "Направо"
-                    PictureBox_group_2.Image = Image.FromFile(st & "\group_r.bmp")
+                    PictureBox_group_2.Image = Image.FromFile(st & "/group_r.bmp")
                 Case 4
                     ComboBox_group_2.Text = "Налево+Прямо"
-                    PictureBox_group_2.Image = Image.FromFile(st & "\group_l_th.bmp")
+                    PictureBox_group_2.Image = Image.FromFile(st & "/group_l_th.bmp")
                 Case 5
                     ComboBox_group_2.Text = "Прямо+Направо"
-                    PictureBox_group_2.Image = Image.FromFile(st & "\group_th_r.bmp")
+                    PictureBox_group_2.Image = Image.FromFile(st & "/group_th_r.bmp")
                 Case 6
                     ComboBox_group_2.Text = "Налево+Прямо+Направо"
-                    PictureBox_group_2.Image = Image.FromFile(st & "\group_l_th_r.bmp")
+                    PictureBox_group_2.Image = Image.FromFile(st & "/group_l_th_r.bmp")
                 Case 7
                     ComboBox_group_2.Text = "Налево+Направо"
-                    PictureBox_group_2.Image = Image.FromFile(st & "\group_l_r.bmp")
+                    PictureBox_group_2.Image = Image.FromFile(st & "/group_l_r.bmp")
             End Select
             TextBox_Pbulic_2.Text = cr(0).Item(47)
             TextBox_Parking_2.Text = cr(0).Item(48)
@@ -129,25 +129,25 @@ Partial Public Class main
             Select Case cr(0).Item(50)
                 Case 1
                     ComboBox_group_3.Text = "Налево"
-                    PictureBox_group_3.Image = Image.FromFile(st & "\group_l.bmp")
+                    PictureBox_group_3.Image = Image.FromFile(st & "/group_l.bmp")
                 Case 2
                     ComboBox_group_3.Text = "Прямо"
-                    PictureBox_group_3.Image = Image.FromFile(st & "\group_th.bmp")
+                    PictureBox_group_3.Image = Image.FromFile(st & "/group_th.bmp")
                 Case 3
                     ComboBox_group_3.Text = "Направо"
-                    PictureBox_group_3.Image = Image.FromFile(st & "\group_r.bmp")
+                    PictureBox_group_3.Image = Image.FromFile(st & "/group_r.bmp")
                 Case 4
                     ComboBox_group_3.Text = "Налево+Прямо"
-                    PictureBox_group_3.Image = Image.FromFile(st & "\group_l_th.bmp")
+                    PictureBox_group_3.Image = Image.FromFile(st & "/group_l_th.bmp")
                 Case 5
                     ComboBox_group_3.Text = "Прямо+Направо"
-                    PictureBox_group_3.Image = Image.FromFile(st & "\group_th_r.bmp")
+                    PictureBox_group_3.Image = Image.FromFile(st & "/group_th_r.bmp")
                 Case 6
                     ComboBox_group_3.Text = "Налево+Прямо+Направо"
-                    PictureBox_group_3.Image = Image.FromFile(st & "\group_l_th_r.bmp")
+                    PictureBox_group_3.Image = Image.FromFile(st & "/group_l_th_r.bmp")
                 Case 7
                     ComboBox_group_3.Text = "Налево+Направо"
-                    PictureBox_group_3.Image = Image.FromFile(st & "\group_l_r.bmp")
+                    PictureBox_group_3.Image = Image.FromFile(st & "/group_l_r.bmp")
             End Select
             TextBox_Pbulic_3.Text = cr(0).Item(51)
             TextBox_Parking_3.Text = cr(0).Item(52)
