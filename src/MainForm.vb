@@ -529,8 +529,10 @@ Err1:
         opened = 1
         Me.Refresh()
 
-        ' choose_leg is called only when at least one leg was loaded.
+        ' choose_leg is called only when at least one leg was loaded. It loads the grid's current
+        ' row, so the first approach is made current.
         If countlegs <> 0 Then
+            DataGridView_list_legs.CurrentCell = DataGridView_list_legs.Rows(0).Cells(0)
             choose_leg()
         End If
         Exit Sub

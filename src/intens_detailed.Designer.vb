@@ -184,9 +184,9 @@ Partial Class intens_detailed
         '
         'intens_detailed
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(224, 262)
+        Me.AcceptButton = Me.Button1
+        Me.CancelButton = Me.Button2
+        Me.ClientSize = New System.Drawing.Size(224, 290)
         Me.ControlBox = False
         Me.Controls.Add(Me.Text1)
         Me.Controls.Add(Me.Label1)

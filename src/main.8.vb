@@ -354,7 +354,8 @@ err:
     ''' green and amber over it, each split in two where it wraps past the cycle end.
     ''' </summary>
     Public Sub acad_export()
-        Dim file As New System.IO.StreamWriter(acad_name, False, System.Text.Encoding.UTF8)
+        ' AutoCAD reads a script in the ANSI code page, 1251 for Russian texts.
+        Dim file As New System.IO.StreamWriter(acad_name, False, System.Text.Encoding.GetEncoding(1251))
         Dim y As Integer = -5
         file.WriteLine("_TEXT 0,0 5 0 " & str_from_Me_text(Me.Text))
         For Each i As DataRow In DataSet1.Tables(3).Rows
