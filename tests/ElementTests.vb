@@ -99,6 +99,8 @@ Public Class ElementTests
         form.DataGridView_list_legs.CurrentCell = form.DataGridView_list_legs.Rows(1).Cells(0)
         Assert.Equal("Подход 2", form.TextBox_name_leg.Text)
         Assert.Equal("0", form.TextBox_Intens_l.Text)
+        ' The list's context menu refreshes it.
+        form.ToolStripMenuItem4.PerformClick()
         form.Close()
     End Sub
 

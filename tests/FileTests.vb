@@ -47,20 +47,25 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub CalculatedProjectExportsToExcel()
+    Public Sub OpenedCalculatedProjectExportsToExcel()
+        Dim path As String = TempFile("calculated.светофор2")
         Dim form As main = Example()
         Phases(form)
         form.LOS_ToolStripButton.PerformClick()
-        Dim folder As String = IO.Path.GetDirectoryName(TempFile("Book1.txt"))
-        Environment.CurrentDirectory = folder
+        Choose(form.SaveFileDialog1, path)
+        form.Save_as_ToolStripMenuItem.PerformClick()
+        form = Start()
+        Choose(form.OpenFileDialog1, path)
+        form.Open_ToolStripMenuItem1.PerformClick()
+        Environment.CurrentDirectory = IO.Path.GetDirectoryName(path)
         IO.File.Delete("Book1.txt")
         form.ToolStripButton_export.PerformClick()
         Dim lines() As String = IO.File.ReadAllLines("Book1.txt")
-        Assert.Equal("Подход" & vbTab & "Группа" & vbTab & "g" & vbTab & "r" & vbTab & "y" & vbTab & "V" & vbTab & "c" & vbTab & "d" & vbTab & "LOS" & vbTab & "da" & vbTab & "LOSa", lines(6))
+        Assert.Equal(path, lines(3).Trim())
+        Assert.Equal(String.Join(vbTab, "Подход", "Группа", "g", "r", "y", "V", "c", "d", "LOS", "da", "LOSa"), lines(6))
         Assert.Equal(String.Join(vbTab, "Юг", "Налево+Прямо+Направо", "26", "60", "4", "500", "819", "17", "B", "17", "B"), lines(9))
         Assert.Equal(String.Join(vbTab, "Переход 1", "", "56", "30", "4", "120", "13", "9,63", "A", "", ""), lines(13))
-        Assert.StartsWith("Средняя задержка на перекрестке в целом di, с", lines(16))
-        Assert.EndsWith("15" & vbTab, lines(16))
+        Assert.Equal("Длина цикла регулирования С, с" & New String(vbTab, 9) & "60" & vbTab, lines(15))
         form.Close()
     End Sub
 
