@@ -78,21 +78,13 @@ Public Class Range
         app.SelectRange(Me)
     End Sub
 
-    Public Property FormulaR1C1() As Object
-        Get
-            Return Value
-        End Get
+    Public WriteOnly Property FormulaR1C1() As Object
         Set(ByVal text As Object)
             Value = text
         End Set
     End Property
 
-    Public Property Value() As Object
-        Get
-            Dim text As String = Nothing
-            app.Cells.TryGetValue(FirstCell, text)
-            Return text
-        End Get
+    Public WriteOnly Property Value() As Object
         Set(ByVal text As Object)
             app.Cells(FirstCell) = CStr(text)
         End Set
