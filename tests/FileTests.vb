@@ -47,6 +47,28 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub ProjectNamedOnTheCommandLineOpensAtStart()
+        Dim path As String = TempFile("argument.светофор2")
+        Dim form As main = Example()
+        Choose(form.SaveFileDialog1, path)
+        form.Save_as_ToolStripMenuItem.PerformClick()
+        form.Close()
+
+        form = Start(path)
+        Assert.Equal(New String() {"Внимание!", "Демонстрационная версия!"}, Shown.ToArray())
+        Assert.Equal("Светофор 2.0 - " & path, form.Text)
+        Assert.Equal(2, form.DataGridView_list_legs.Rows.Count)
+        Assert.Equal("Север", form.TextBox_name_leg.Text)
+        form.Close()
+
+        ' A missing file gets the program's error message and leaves the window empty.
+        form = Start(TempFile("missing.светофор2"))
+        Assert.Equal("Непредвиденная ошибка!", Shown.Last())
+        Assert.Equal("Светофор 2.0", form.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub OpenedCalculatedProjectExportsToExcel()
         Dim path As String = TempFile("calculated.светофор2")
         Dim form As main = Example()

@@ -22,8 +22,9 @@ Module Ui
         Next
     End Sub
 
-    ' A new main window with the module's state as at the program's start.
-    Function Start() As main
+    ' A new main window with the module's state as at the program's start, given these
+    ' command-line arguments.
+    Function Start(ByVal ParamArray commandLine() As String) As main
         ' A window left open by a failed test would still apply the module's flags in its Timer1.
         For Each open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
             open.Close()
@@ -34,6 +35,7 @@ Module Ui
         countlegs = 0 : currentleg = 0 : countpedes = 0 : currentpedes = 0 : countwithout = 0 : currentwithout = 0
         step_number = 1 : calculated = 0 : opened = 0 : acad = 0 : new_save = 0 : update_intens = 0 : counted_phases = 0
         Cycle = 60 : Lost = 4 : T = 1 : time_step = 1
+        Raise(New Global.Traffic_signals_2.My.MyApplication(), "OnStartup", New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(commandLine)))
         Closer.Start()
         Dim form As New main
         form.Show()
