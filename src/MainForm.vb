@@ -63,6 +63,10 @@ Partial Public Class main
             End If
 
         Next
+        penzel.Dispose()
+        pencil.Dispose()
+        penpink.Dispose()
+        penblack.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -537,6 +541,7 @@ Err1:
         End If
         Exit Sub
 Err1:
+        If reader IsNot Nothing Then reader.Close()
         MsgBox("Ошибка", MsgBoxStyle.Critical, "Непредвиденная ошибка!")
     End Sub
 

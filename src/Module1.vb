@@ -290,11 +290,11 @@ en:
         If r2 > g2 Then
             c2 = Cycle
         End If
-        ' Samples i from 0 to Cycle inclusive, so there are Cycle+1 points. For an unwrapped group
-        ' the test is Rend < i <= Gend. When Rend > Gend, c adds Cycle to both sides, which leaves
-        ' i <= Gend as the only effective bound.
-        For i = 0 To Cycle
-            If i + c1 <= g1 + c1 And i + c1 > r1 And i + c2 <= g2 + c2 And i + c2 > r2 Then
+        ' Counts the seconds 1 to Cycle that are green in both groups. For an unwrapped group the
+        ' test is Rend < i <= Gend; when Rend > Gend (c is Cycle), green runs from Rend to the
+        ' cycle end and on from 0 to Gend, so i > Rend or i <= Gend.
+        For i = 1 To Cycle
+            If (i > r1 And i <= g1 Or c1 > 0 And (i > r1 Or i <= g1)) And (i > r2 And i <= g2 Or c2 > 0 And (i > r2 Or i <= g2)) Then
                 g_X = g_X + 1
             End If
         Next
@@ -328,6 +328,7 @@ en:
 
     Public Function flt0(ByVal group As Integer, ByVal LT As Integer, ByVal V As Integer) As Decimal
         On Error GoTo en
+        If V = 0 Then Return 1
         flt0 = 0.95
         If group <> 1 Then
             flt0 = 1 / (1 + 0.05 * LT / V)
@@ -352,6 +353,8 @@ en:
         Dim X_R As Integer
         Dim Vgo2 As Integer
         V = group_V(group, LT, TH, RT)
+        ' A group without volume has no right turns to slow it, and RT / V would not be a number.
+        If V = 0 Then Return 1
 
         Frt = 0.85
         If group <> 3 Then
@@ -432,6 +435,7 @@ en:
 
     Public Function frt0(ByVal group As Integer, ByVal RT As Integer, ByVal V As Integer, ByVal Lanes As Integer) As Decimal
         On Error GoTo en
+        If V = 0 Then Return 1
         frt0 = 0.85
         If group <> 3 Then
             ' Example: RT 100, V 400 gives 1 - 0.15*0.25 = 0.9625. A single shared lane instead

@@ -3,12 +3,13 @@ Partial Public Class main
 
    ''' <summary>
    ''' Three modes are chosen by flags set before the dialog opens: acad export, starting a new
-   ''' project when new_save is 1, or writing the current project. Any error jumps to the generic
-   ''' message and skips the remaining steps.
+   ''' project when new_save is 1, or writing the current project. Any error closes the file,
+   ''' shows the generic message and skips the remaining steps.
    ''' </summary>
    Private Sub SaveFileDialog1_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
 
         Dim i, j As Integer
+        Dim file As System.IO.StreamWriter = Nothing
         On Error GoTo 1
 
         If acad = 1 Then
@@ -84,7 +85,7 @@ Partial Public Class main
                 ' Each section starts with a name line, followed by one line per row with every
                 ' field ended by ";", including the last. Changing a column count here changes the
                 ' format that readers of these files must parse.
-                Dim file As New System.IO.StreamWriter(filename, False, System.Text.Encoding.UTF8)
+                file = New System.IO.StreamWriter(filename, False, System.Text.Encoding.UTF8)
                 file.WriteLine("LEGS")
                 ' Only the first countlegs rows are written, 56 fields each. countlegs must not
                 ' exceed the table's row count, or writing stops at the error message.
@@ -141,6 +142,7 @@ Partial Public Class main
         End If
         Exit Sub
 1:
+        If file IsNot Nothing Then file.Close()
         MsgBox("Ошибка", MsgBoxStyle.Critical, "Непредвиденная ошибка!")
 
     End Sub
@@ -190,7 +192,8 @@ Partial Public Class main
     End Sub
     ''' <summary>
     ''' Polls flags set elsewhere and applies pending results on the UI thread. Each flag is cleared
-    ''' only after its block finishes, so the work runs once per request.
+    ''' after its block finishes, and the counts' flag also on an error, so the work runs once per
+    ''' request.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         On Error GoTo 1
@@ -353,6 +356,8 @@ Partial Public Class main
 
         Exit Sub
 1:
+        ' The request is dropped, so the message is shown once and not on every tick.
+        update_intens = 0
         MsgBox("Ошибка ввода данных!", vbCritical, "Ошибка")
 
     End Sub

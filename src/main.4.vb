@@ -14,7 +14,7 @@ Partial Public Class main
         ' nothing.
         If calculated <> 0 Then
             'ПОЯВЛЯЕТСЯ OFFICE Excel
-            Dim app As New Excel.Application
+            Dim app As Excel.Application
             app = New Excel.Application
             ' Range, Columns and Selection below are not qualified by a sheet, so they act on the
             ' active sheet of this new workbook.
@@ -39,7 +39,7 @@ Partial Public Class main
             app.Selection.ColumnWidth = 5.29
             app.Columns("I:I").Select()
             app.Selection.ColumnWidth = 4.14
-            app.Columns("G:G").Select()
+            app.Columns("J:J").Select()
             app.Selection.ColumnWidth = 4.29
             app.Columns("K:K").Select()
             app.Selection.ColumnWidth = 5.29

@@ -2,10 +2,10 @@ Partial Public Class main
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Loads the selected approach row into the editing controls. Any runtime error, such as a
-    ''' missing image, a value outside a NumericUpDown's range or an empty Select result, jumps to
-    ''' err. Controls set before the failure keep the new values, and later ones keep the previous
-    ''' approach's values, so field order decides what survives a bad row.
+    ''' Loads the selected approach row into the editing controls. A grid without a current row
+    ''' jumps to err. Any runtime error in the row, such as a missing image, a value outside a
+    ''' NumericUpDown's range or an empty Select result, jumps to bad_row and is reported; controls
+    ''' set before the failure keep the new values, and later ones keep the previous approach's.
     ''' </summary>
     Sub choose_leg() Handles DataGridView_list_legs.Click, DataGridView_list_legs.SelectionChanged
         On Error GoTo err
@@ -16,6 +16,9 @@ Partial Public Class main
         ' Column 0 of the table row at the grid's current position is the key that the Select
         ' below filters on.
         currentleg = DataSet1.Tables(0).Rows(DataGridView_list_legs.CurrentRow.Index).Item(0)
+        ' A list being refilled or emptied may have no current row, which is passed over; a
+        ' value of the row that the controls can't take is reported.
+        On Error GoTo bad_row
         SplitContainer1.Panel2.Enabled = True
         Dim cr() As DataRow
         ' The filter is built by concatenation, so currentleg must format as a plain number. cr(0)
@@ -164,6 +167,9 @@ Partial Public Class main
         NumericUpDown_leg_phase.Value = cr(0).Item(54)
         NumericUpDown_grade.Value = cr(0).Item(55)
 err:
+        Exit Sub
+bad_row:
+        MsgBox("Ошибка ввода данных!", MsgBoxStyle.Critical, "Ошибка")
     End Sub
 
     ''' <summary>
@@ -190,6 +196,7 @@ err:
         ' The panel is enabled before the row is read, so it stays enabled even if loading fails.
         Panel_pedes.Enabled = True
         currentpedes = DataSet1.Tables(1).Rows(DataGridView_list_pedes.CurrentRow.Index).Item(0)
+        On Error GoTo bad_row
         Dim cr() As DataRow
         cr = DataSet1.Tables(1).Select("count =" & currentpedes)
         TextBox_pedes_name.Text = cr(0).Item(1)
@@ -209,6 +216,9 @@ err:
             NumericUpDown_pedes_phase.Value = cr(0).Item(7)
         End If
 err:
+        Exit Sub
+bad_row:
+        MsgBox("Ошибка ввода данных!", MsgBoxStyle.Critical, "Ошибка")
     End Sub
 
     Private Sub DataGridView_list_without_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView_list_without.Click

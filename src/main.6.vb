@@ -2,8 +2,8 @@ Partial Public Class main
     Inherits System.Windows.Forms.Form
 
     Public Sub choose_without()
-        ' Any error, such as no matching row, no current grid row or a null field, jumps to L0 and
-        ' leaves the screen as far as it got.
+        ' No current grid row jumps to L0. Any later error, such as no matching row or a null
+        ' field, jumps to bad_row and is reported; the screen stays as far as it got.
         On Error GoTo L0
         ' Nothing is loaded or shown when there are no entries.
         If countwithout = 0 Then
@@ -72,6 +72,7 @@ Partial Public Class main
         GroupBox_without.Enabled = True
         ' This assumes the grid rows are in the same order as the rows of table 2.
         currentwithout = DataSet1.Tables(2).Rows(DataGridView_list_without.CurrentRow.Index).Item(0)
+        On Error GoTo bad_row
         row1 = DataSet1.Tables(2).Select("count =" & currentwithout)
         TextBox_name_without.Text = row1(0).Item(1)
         row2 = DataSet1.Tables(0).Select("column1 =" & row1(0).Item(2))
@@ -147,5 +148,7 @@ Partial Public Class main
             ListBox_without_3_1.Text = ""
         End If
 L0:     Exit Sub
+bad_row:
+        MsgBox("Ошибка ввода данных!", MsgBoxStyle.Critical, "Ошибка")
     End Sub
 End Class

@@ -7,23 +7,23 @@ Public Class phase_allocation
 
 
         On Error GoTo Errors
+        Dim p1, p2, p3, p4, p5, p6, p7, p8 As Integer
         ' Convert.ToInt32 throws on empty or non-integer text and jumps to Errors; each value is
-        ' clamped to 0..Cycle.
-        phase_1 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text1.Text)))
-        phase_2 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text2.Text)))
-        phase_3 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text3.Text)))
-        phase_4 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text4.Text)))
-        phase_5 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text5.Text)))
-        phase_6 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text6.Text)))
-        phase_7 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text7.Text)))
-        phase_8 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text8.Text)))
+        ' clamped to 0..Cycle. The phases are stored only once their sum is accepted.
+        p1 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text1.Text)))
+        p2 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text2.Text)))
+        p3 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text3.Text)))
+        p4 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text4.Text)))
+        p5 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text5.Text)))
+        p6 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text6.Text)))
+        p7 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text7.Text)))
+        p8 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text8.Text)))
 
-        ' Phases parsed so far are already stored, so a rejected sum still leaves the new phase
-        ' values in place.
-        If phase_1 + phase_2 + phase_3 + phase_4 + phase_5 + phase_6 + phase_7 + phase_8 <> Cycle Then
+        If p1 + p2 + p3 + p4 + p5 + p6 + p7 + p8 <> Cycle Then
             MsgBox("Сумма фаз регулирования должна быть равна циклу регулирования!", 16, "Ошибка!")
             Exit Sub
         End If
+        phase_1 = p1 : phase_2 = p2 : phase_3 = p3 : phase_4 = p4 : phase_5 = p5 : phase_6 = p6 : phase_7 = p7 : phase_8 = p8
 
         ' Зелёные сигналы (горящие)
 
@@ -224,7 +224,7 @@ Public Class phase_allocation
         Exit Sub
 
 Errors:
-        ' The dialog stays open, but phases read before the bad box keep their new values.
+        ' The dialog stays open and the stored phases keep their values.
         MsgBox("Ошибка ввода данных!", 16, "Ошибка!")
 
     End Sub

@@ -65,6 +65,17 @@ Public Class ElementTests
         Assert.Contains("Ошибка!", Shown)
         Assert.Equal(0, update_intens)
         Assert.Equal(0, form.DataSet1.Tables(0).Rows(0)(19))
+        ' Counts whose weighted sum is out of range are reported once and dropped.
+        Answer = Sub(open As Form)
+                     Dim dialog As intens_detailed = open
+                     dialog.Text9.Text = "1000000000"
+                     dialog.Button1.PerformClick()
+                 End Sub
+        form.Button_intens_th.PerformClick()
+        Tick(form)
+        Tick(form)
+        Assert.Equal(1, Shown.FindAll(Function(caption) caption = "Ошибка").Count)
+        Assert.Equal(0, update_intens)
         form.Close()
     End Sub
 

@@ -61,6 +61,16 @@ Public Class FileTests
         Assert.Equal("Север", form.TextBox_name_leg.Text)
         form.Close()
 
+        ' An approach whose grade is out of the editor's range is reported as it loads.
+        Dim lines() As String = IO.File.ReadAllLines(path)
+        Dim fields() As String = lines(1).Split(";"c)
+        fields(55) = "12"
+        lines(1) = String.Join(";", fields)
+        IO.File.WriteAllLines(path, lines)
+        form = Start(path)
+        Assert.Equal("Ошибка", Shown.Last())
+        form.Close()
+
         ' A missing file gets the program's error message and leaves the window empty.
         form = Start(TempFile("missing.светофор2"))
         Assert.Equal("Непредвиденная ошибка!", Shown.Last())

@@ -43,6 +43,9 @@ Public Class RuleTests
         Assert.Equal(26, ge(56, 30, 4))
         Assert.Equal(10.8D, dp(56, 32, 4))
         Assert.Equal(9.63D, dp(56, 30, 4))
+        ' Seconds green in both groups: 51..60 and 1..20 against 1..55, then against 41..60 and 1..10.
+        Assert.Equal(25, g_X(20, 50, 55, 0))
+        Assert.Equal(20, g_X(20, 50, 10, 40))
     End Sub
 
     <Fact>

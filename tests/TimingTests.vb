@@ -68,6 +68,18 @@ Public Class TimingTests
         Assert.Equal(New Object() {26, 26, 26, 56}, Column(form, 6))
         Assert.Equal(New Object() {60, 60, 60, 30}, Column(form, 7))
         Assert.Equal(New Object() {4, 4, 4, 4}, Column(form, 8))
+        ' Phases whose sum is not the cycle are refused and leave the stored ones as they were.
+        Answer = Sub(open As Form)
+                     Dim dialog As phase_allocation = open
+                     dialog.Text1.Text = "40"
+                     open.BeginInvoke(Sub()
+                                          dialog.Button1.PerformClick()
+                                          dialog.Button2.PerformClick()
+                                      End Sub)
+                 End Sub
+        form.ToolStripButton_Phases_allocation.PerformClick()
+        Assert.Equal("Ошибка!", Shown.Last())
+        Assert.Equal(30, phase_1)
         form.Close()
     End Sub
 

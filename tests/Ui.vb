@@ -30,7 +30,12 @@ Module Ui
             open.Close()
         Next
         Shown.Clear()
-        Answer = Nothing
+        ' Under the test host the program's folder is this one, where the build copies its files;
+        ' main_Load's first notice is answered after it has set st and before a project opens.
+        Answer = Sub(open As Form)
+                     st = AppDomain.CurrentDomain.BaseDirectory
+                     open.Close()
+                 End Sub
         filename = ""
         countlegs = 0 : currentleg = 0 : countpedes = 0 : currentpedes = 0 : countwithout = 0 : currentwithout = 0
         step_number = 1 : calculated = 0 : opened = 0 : acad = 0 : new_save = 0 : update_intens = 0 : counted_phases = 0
@@ -40,8 +45,6 @@ Module Ui
         Dim form As New main
         form.Show()
         Application.DoEvents()
-        ' Under the test host the program's folder is this one, where the build copies its files.
-        st = AppDomain.CurrentDomain.BaseDirectory
         Return form
     End Function
 
