@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Drawing.Drawing2D
 
 Partial Public Class main
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,0 @@
-Imports System.Drawing.Drawing2D
-Partial Class main
-    Inherits System.Windows.Forms.Form
-
-End Class
