@@ -25,7 +25,7 @@ Public Class intens_detailed
         Exit Sub
 
 Errors:
-        MsgBox("Ошибка ввода данных!", 16, "Ошибка!")
+        MsgBox("Ошибка ввода данных!", MsgBoxStyle.Critical, "Ошибка!")
     End Sub
 
     Private Sub intens_detailed_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

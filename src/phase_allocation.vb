@@ -20,7 +20,7 @@ Public Class phase_allocation
         p8 = Math.Max(0, Math.Min(Cycle, Convert.ToInt32(Text8.Text)))
 
         If p1 + p2 + p3 + p4 + p5 + p6 + p7 + p8 <> Cycle Then
-            MsgBox("Сумма фаз регулирования должна быть равна циклу регулирования!", 16, "Ошибка!")
+            MsgBox("Сумма фаз регулирования должна быть равна циклу регулирования!", MsgBoxStyle.Critical, "Ошибка!")
             Exit Sub
         End If
         phase_1 = p1 : phase_2 = p2 : phase_3 = p3 : phase_4 = p4 : phase_5 = p5 : phase_6 = p6 : phase_7 = p7 : phase_8 = p8
@@ -225,11 +225,11 @@ Public Class phase_allocation
 
 Errors:
         ' The dialog stays open and the stored phases keep their values.
-        MsgBox("Ошибка ввода данных!", 16, "Ошибка!")
+        MsgBox("Ошибка ввода данных!", MsgBoxStyle.Critical, "Ошибка!")
 
     End Sub
 
-    Private Sub intens_detailed_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub phase_allocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Shows the current phase values, so reopening keeps the last ones entered.
         Text1.Text = phase_1
         Text2.Text = phase_2
