@@ -19,22 +19,21 @@ Partial Public Class main
         Dim event_ord As Integer
         Dim g As Graphics = e.Graphics
         Dim penzel As New Pen(Color.Green)
-        Dim pencil As New Pen(Color.Red)
-        Dim penpink As New Pen(Color.Yellow)
+        Dim penred As New Pen(Color.Red)
+        Dim penyellow As New Pen(Color.Yellow)
         Dim penblack As New Pen(Color.Black)
         penblack.Width = 1
         penzel.Width = 14
-        pencil.Width = 14
-        penpink.Width = 14
+        penred.Width = 14
+        penyellow.Width = 14
         Dim i As DataRow
-        Dim table_Events As DataTable = DataSet1.Tables(3)
-        For Each i In table_Events.Rows
+        For Each i In DataSet1.Tables(3).Rows
             ' Rows are 15 pixels apart and the first bar sits at y 20. With 14-pixel pens each bar
             ' covers step_-7 to step_+7.
             step_ = step_ + 15
             ' Red is drawn first so green and amber paint over it, and whatever they leave
             ' uncovered shows as red.
-            g.DrawLine(pencil, 119, step_, 480, step_)
+            g.DrawLine(penred, 119, step_, 480, step_)
             ' The thin black line on the lower edge of the bar separates it from the next row.
             g.DrawLine(penblack, 119, step_ + 7, 479, step_ + 7)
             ' When the green start is not before its end, green crosses the cycle boundary and is
@@ -55,18 +54,18 @@ Partial Public Class main
             If (i(6) + i(8)) <= Cycle Then
                 event_abs = (i(6) * 361) / Cycle + 119
                 event_ord = ((i(6) + i(8)) * 361) / Cycle + 119
-                g.DrawLine(penpink, event_abs, step_, event_ord, step_)
+                g.DrawLine(penyellow, event_abs, step_, event_ord, step_)
             Else
                 event_abs = (i(6) * 361) / Cycle + 119
                 event_ord = ((i(6) + i(8) - Cycle) * 361) / Cycle + 119
-                g.DrawLine(penpink, event_abs, step_, 480, step_)
-                g.DrawLine(penpink, 119, step_, event_ord, step_)
+                g.DrawLine(penyellow, event_abs, step_, 480, step_)
+                g.DrawLine(penyellow, 119, step_, event_ord, step_)
             End If
 
         Next
         penzel.Dispose()
-        pencil.Dispose()
-        penpink.Dispose()
+        penred.Dispose()
+        penyellow.Dispose()
         penblack.Dispose()
     End Sub
 
@@ -251,7 +250,7 @@ Err1:
                 writer.WriteLine()
             Next
             writer.WriteLine("PEDES")
-            For k = 0 To CInt(countpedes - 1)
+            For k = 0 To countpedes - 1
                 For p = 0 To 7
                     writer.Write(DataSet1.Tables(1).Rows(k)(p))
                     writer.Write(";")
@@ -259,7 +258,7 @@ Err1:
                 writer.WriteLine()
             Next
             writer.WriteLine("CONFLICTS")
-            For k = 0 To CInt(countwithout - 1)
+            For k = 0 To countwithout - 1
                 For p = 0 To 10
                     writer.Write(DataSet1.Tables(2).Rows(k)(p))
                     writer.Write(";")
@@ -268,9 +267,8 @@ Err1:
             Next
             writer.WriteLine("SIGNALS")
             Dim i As DataRow
-            Dim table_Events As DataTable = DataSet1.Tables(3)
             ' Signals have no counter, so every row of table 3 is written, 47 fields each.
-            For Each i In table_Events.Rows
+            For Each i In DataSet1.Tables(3).Rows
                 For p = 0 To 46
                     writer.Write(i(p))
                     writer.Write(";")
@@ -333,7 +331,7 @@ Err1:
                 writer.WriteLine()
             Next
             writer.WriteLine("PEDES")
-            For k = 0 To CInt(countpedes - 1)
+            For k = 0 To countpedes - 1
                 For p = 0 To 7
                     writer.Write(DataSet1.Tables(1).Rows(k)(p))
                     writer.Write(";")
@@ -341,7 +339,7 @@ Err1:
                 writer.WriteLine()
             Next
             writer.WriteLine("CONFLICTS")
-            For k = 0 To CInt(countwithout - 1)
+            For k = 0 To countwithout - 1
                 For p = 0 To 10
                     writer.Write(DataSet1.Tables(2).Rows(k)(p))
                     writer.Write(";")
@@ -350,8 +348,7 @@ Err1:
             Next
             writer.WriteLine("SIGNALS")
             Dim i As DataRow
-            Dim table_Events As DataTable = DataSet1.Tables(3)
-            For Each i In table_Events.Rows
+            For Each i In DataSet1.Tables(3).Rows
                 For p = 0 To 46
                     writer.Write(i(p))
                     writer.Write(";")
@@ -406,14 +403,12 @@ Err1:
         Dim col As Integer
         Dim i As DataRow
         Dim leg_name As String
-        Dim table_lost_legs As DataTable
         DataGridView_list_legs.Visible = True
         DataGridView_list_pedes.Visible = False
         DataGridView_list_without.Visible = False
         ' Clearing first keeps rows from the previous project out of the loaded one.
         For col = 0 To 6
-            table_lost_legs = DataSet1.Tables(col)
-            table_lost_legs.Rows.Clear()
+            DataSet1.Tables(col).Rows.Clear()
         Next
         TreeView2.Nodes(0).Nodes.Clear()
         ListBox_legs.Items.Clear()
@@ -442,7 +437,7 @@ Err1:
         step_number = 1
         main_phases_amount = 0
 
-        Dim charsToTrim() As Char = {";"c}
+        Dim separator() As Char = {";"c}
         Dim readedline As String
         Dim masstr() As String
         Dim newRow As DataRow
@@ -459,7 +454,7 @@ Err1:
                 Do While (readedline <> "PEDES")
                     ' The trailing ";" leaves an empty last element. Each line needs at least 56
                     ' fields, or masstr(col) raises an error.
-                    masstr = readedline.Split(charsToTrim) '//заполняем строку
+                    masstr = readedline.Split(separator) '//заполняем строку
                     newRow = DataSet1.Tables(0).NewRow()
                     For col = 0 To 55
                         newRow(col) = masstr(col)
@@ -469,8 +464,7 @@ Err1:
                     readedline = reader.ReadLine
                 Loop
                 ListBox_legs.Items.Clear()
-                Dim table_legs As DataTable = DataSet1.Tables(0)
-                For Each i In table_legs.Rows
+                For Each i In DataSet1.Tables(0).Rows
                     leg_name = i(1)
                     ListBox_legs.Items.Add(leg_name)
                 Next
@@ -478,7 +472,7 @@ Err1:
             If readedline = "PEDES" Then
                 readedline = reader.ReadLine
                 Do While (readedline <> "CONFLICTS")
-                    masstr = readedline.Split(charsToTrim) '//заполняем строку
+                    masstr = readedline.Split(separator) '//заполняем строку
                     newRow = DataSet1.Tables(1).NewRow()
                     For col = 0 To 7
                         newRow(col) = masstr(col)
@@ -491,7 +485,7 @@ Err1:
             If readedline = "CONFLICTS" Then
                 readedline = reader.ReadLine
                 Do While (readedline <> "SIGNALS")
-                    masstr = readedline.Split(charsToTrim) '//заполняем строку
+                    masstr = readedline.Split(separator) '//заполняем строку
                     newRow = DataSet1.Tables(2).NewRow()
                     For col = 0 To 10
                         newRow(col) = masstr(col)
@@ -505,7 +499,7 @@ Err1:
             If readedline = "SIGNALS" Then
                 readedline = reader.ReadLine
                 Do While (readedline <> "PARAMETERS")
-                    masstr = readedline.Split(charsToTrim) '//заполняем строку
+                    masstr = readedline.Split(separator) '//заполняем строку
                     newRow = DataSet1.Tables(3).NewRow()
                     For col = 0 To 46
                         newRow(col) = masstr(col)
@@ -520,7 +514,7 @@ Err1:
                 readedline = reader.ReadLine
                 ' The first field is Cycle and the second is Lost, matching the order in which
                 ' they are saved.
-                masstr = readedline.Split(charsToTrim) '//заполняем строку
+                masstr = readedline.Split(separator) '//заполняем строку
                 Cycle = masstr(0)
                 Lost = masstr(1)
                 ToolStripComboBox_Lost_time.Text = Lost

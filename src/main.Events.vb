@@ -115,9 +115,8 @@ Partial Public Class main
                 file.WriteLine("SIGNALS")
 
 
-                Dim External_tbl = DataSet1.Tables(3)
                 ' Signal rows are written in full regardless of any counter, 47 fields per row.
-                For Each row As DataRow In External_tbl.Rows
+                For Each row As DataRow In DataSet1.Tables(3).Rows
                     For j = 0 To 46
 
                         file.Write(row(j))
