@@ -199,7 +199,6 @@ Module Module1
     Public Function PF(ByVal AT As Decimal, ByVal g_c As Decimal) As Decimal
         Dim Fp As Decimal
         Dim R_r As Decimal
-        Dim R_Ft As Decimal
         Select Case AT
             Case 1
                 Fp = 1
